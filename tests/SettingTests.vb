@@ -56,10 +56,11 @@ Public Class SettingTests
     <InlineData(&H120, "txtADCount chkPullUpStop4 txtPort3 txtPort4 txtOut3 txtOut4 chkPwm chkPwm2 chkOscillo chkCntr1 cmbCh1Edge cmbCh1PS chkCntr2 cmbCh2PS")>
     <InlineData(&H121, "txtADCount chkPullUpStop4 txtPort3 txtPort4 txtOut1 txtOut2 txtOut3 txtOut4 chkPwm chkPwm2 chkOscillo chkCntr1 cmbCh1Edge cmbCh1PS chkCntr2 cmbCh2PS")>
     Public Sub ProductDisablesItsControls(ByVal productId As Integer, ByVal disabled As String)
+        Dim names = disabled.Split(" "c)
         Using form = Open("ProductID=" & productId)
             For Each control As Control In form.Controls
                 If TypeOf control IsNot Label Then
-                    Assert.True(control.Enabled <> disabled.Split(" "c).Contains(control.Name), control.Name)
+                    Assert.True(control.Enabled <> names.Contains(control.Name), control.Name)
                 End If
             Next
         End Using
