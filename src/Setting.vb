@@ -151,29 +151,37 @@ Public Class Setting
     ' 入力された設定をデバイスへ設定して終了する
     '-----------------------------------------------------------------------
     Private Sub btnSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetting.Click
-        'アナログ入力可能数の取得
-        pt.ADCount = txtADCount.Text
+        ' A text that does not parse, such as a port that is not up to eight binary digits, is refused
+        ' with a message and nothing is written, so that the user can mend it and click again.
+        Try
+            'アナログ入力可能数の取得
+            pt.ADCount = txtADCount.Text
 
-        'プルアップ停止設定の取得
-        pt.PullUpStop = &H0
-        If (chkPullUpStop2.Checked = True) Then
-            pt.PullUpStop = pt.PullUpStop Or &H1
-        End If
-        If (chkPullUpStop4.Checked = True) Then
-            pt.PullUpStop = pt.PullUpStop Or &H8
-        End If
+            'プルアップ停止設定の取得
+            pt.PullUpStop = &H0
+            If (chkPullUpStop2.Checked = True) Then
+                pt.PullUpStop = pt.PullUpStop Or &H1
+            End If
+            If (chkPullUpStop4.Checked = True) Then
+                pt.PullUpStop = pt.PullUpStop Or &H8
+            End If
 
-        '入力ピン設定の取得
-        pt.InputPort1 = Convert.ToByte(txtPort1.Text, 2)
-        pt.InputPort2 = Convert.ToByte(txtPort2.Text, 2)
-        pt.InputPort3 = Convert.ToByte(txtPort3.Text, 2)
-        pt.InputPort4 = Convert.ToByte(txtPort4.Text, 2)
+            '入力ピン設定の取得
+            pt.InputPort1 = Convert.ToByte(txtPort1.Text, 2)
+            pt.InputPort2 = Convert.ToByte(txtPort2.Text, 2)
+            pt.InputPort3 = Convert.ToByte(txtPort3.Text, 2)
+            pt.InputPort4 = Convert.ToByte(txtPort4.Text, 2)
 
-        '出力初期設定の取得
-        pt.OutDefPort1 = Convert.ToByte(txtOut1.Text, 2)
-        pt.OutDefPort2 = Convert.ToByte(txtOut2.Text, 2)
-        pt.OutDefPort3 = Convert.ToByte(txtOut3.Text, 2)
-        pt.OutDefPort4 = Convert.ToByte(txtOut4.Text, 2)
+            '出力初期設定の取得
+            pt.OutDefPort1 = Convert.ToByte(txtOut1.Text, 2)
+            pt.OutDefPort2 = Convert.ToByte(txtOut2.Text, 2)
+            pt.OutDefPort3 = Convert.ToByte(txtOut3.Text, 2)
+            pt.OutDefPort4 = Convert.ToByte(txtOut4.Text, 2)
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException _
+                OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is ArgumentException
+            MsgBox("入力値が正しくありません")
+            Exit Sub
+        End Try
 
         'PWM設定の取得
         pt.PwmEnable = &H0
